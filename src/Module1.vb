@@ -38,7 +38,7 @@ Module Module1
 
             ' The API ends the path with a null, so everything from the first null onward is
             ' padding and is cut off.
-            Arquivo = InStr(NomeCompletoArquivo, Chr$(0))
+            Arquivo = InStr(NomeCompletoArquivo, Chr(0))
 
             If Arquivo Then
                 NomeCompletoArquivo = Left$(NomeCompletoArquivo, Arquivo - 1)

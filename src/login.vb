@@ -310,7 +310,7 @@ Public Class login
                 nomeservidor = "Padrao"
             End Try
 
-            If myData.Rows(0).Item(5).ToString = "nao" Then
+            If myData.Rows(0).Item(6).ToString = "nao" Then
 
                 MsgBox("Seu email nao foi verificado")
                 Me.Close()
@@ -567,7 +567,7 @@ Public Class login
     End Sub
 
     Private Sub Button3_Click(sender As Object, e As EventArgs) Handles Button3.Click
-        Form1.Close()
+        cadastro.Close()
         Me.Dispose()
         principalANTIGO.Close()
     End Sub

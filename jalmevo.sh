@@ -1,0 +1,77 @@
+#!/usr/bin/env bash
+# Builds, tests and starts the launcher under Mono on Debian, with MariaDB and the stand-ins of stubs/.
+#   ./jalmevo.sh test    install what is missing, set up, build, run the tests
+#   ./jalmevo.sh start   set up, build, start the launcher (under Xvfb where there is no display)
+set -euo pipefail
+cd "$(dirname "$0")"
+root=$PWD
+app=$root/src/bin/Debug/net48
+export ALSA_CONFIG_PATH=$root/stubs/alsa-null.conf DOTNET_CLI_TELEMETRY_OPTOUT=1 DOTNET_NOLOGO=1
+
+install_packages() {
+  local missing=()
+  for p in mono-complete xvfb xauth mariadb-server gcc; do
+    dpkg -s "$p" >/dev/null 2>&1 || missing+=("$p")
+  done
+  if [ ${#missing[@]} -gt 0 ]; then
+    apt-get update -qq
+    DEBIAN_FRONTEND=noninteractive apt-get install -y -qq "${missing[@]}" >/dev/null
+  fi
+}
+
+build() {
+  dotnet build -nologo -v q "${JALMEVO_PROJECT:-tests/Jalmevo.Tests.vbproj}"
+  dotnet build -nologo -v q stubs/WebHost/WebHost.vbproj -o "$root/stubs/WebHost/bin/out"
+  gcc -O2 -o "$app/JalmeVo.exe" stubs/native/service.c
+  for name in JalmeVoLSP.exe JalmeVoLSP.64exe.exe sc JalmevoUpdate.exe; do
+    cp "$app/JalmeVo.exe" "$app/$name"
+  done
+  gcc -O2 -o "$app/cl.exe" stubs/native/standin.c
+  gcc -O2 -o "$app/DirectCap.exe" stubs/native/standin.c
+  ln -sf DirectCap.exe "$app/widecap.exe"
+  gcc -O2 -shared -fPIC -o "$app/libIMAGEHLP.DLL.so" stubs/native/imagehlp.c
+}
+
+setup() {
+  for host in dbserver.example automation.whatismyip.com www.servicehost.example; do
+    grep -q " $host\$" /etc/hosts || echo "127.0.0.1 $host" >> /etc/hosts
+  done
+  mysqladmin ping >/dev/null 2>&1 || service mariadb start >/dev/null
+  mysql < src/schema.sql
+  # The proxifier's registry key, as its installer makes it, in Mono's registry.
+  local key="$HOME/.mono/registry/CurrentUser/software/bert's software/widecap"
+  if [ ! -f "$key/values.xml" ]; then
+    mkdir -p "$key"
+    printf '<values>\n<value name="EnableWideCap"\ntype="int">0</value>\n</values>\n' > "$key/values.xml"
+  fi
+  if ! pgrep -f "WebHost.exe" >/dev/null; then
+    nohup mono "$root/stubs/WebHost/bin/out/WebHost.exe" >/tmp/jalmevo-webhost.log 2>&1 &
+    sleep 1
+  fi
+}
+
+display() {
+  if [ -z "${DISPLAY:-}" ]; then xvfb-run -a -s "-screen 0 1024x768x24" "$@"; else "$@"; fi
+}
+
+case "${1:-}" in
+  test)
+    install_packages
+    build
+    setup
+    runner=$(ls -d ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net472)
+    cd "$app"
+    display mono "$runner/xunit.console.exe" "$root/tests/bin/Debug/net48/Jalmevo.Tests.dll" -parallel none -noshadow
+    ;;
+  start)
+    install_packages
+    build
+    setup
+    cd "$app"
+    display mono Jalmevo.exe
+    ;;
+  *)
+    echo "usage: $0 test|start" >&2
+    exit 2
+    ;;
+esac
