@@ -10,7 +10,7 @@ export ALSA_CONFIG_PATH=$root/stubs/alsa-null.conf DOTNET_CLI_TELEMETRY_OPTOUT=1
 
 install_packages() {
   local missing=()
-  for p in mono-complete xvfb xauth mariadb-server gcc; do
+  for p in mono-complete xvfb xauth mariadb-server gcc iproute2; do
     dpkg -s "$p" >/dev/null 2>&1 || missing+=("$p")
   done
   if [ ${#missing[@]} -gt 0 ]; then
@@ -50,6 +50,19 @@ setup() {
   fi
 }
 
+offline_server() {
+  # The tests' unreachable game server: a host of their own, in a network namespace, that ignores pings.
+  ip netns list | grep -q '^jalmevo-off' && return
+  ip netns add jalmevo-off
+  ip link add jalmevo-h type veth peer name jalmevo-n
+  ip link set jalmevo-n netns jalmevo-off
+  ip addr add 198.18.1.1/24 dev jalmevo-h
+  ip link set jalmevo-h up
+  ip netns exec jalmevo-off ip addr add 198.18.1.2/24 dev jalmevo-n
+  ip netns exec jalmevo-off ip link set jalmevo-n up
+  ip netns exec jalmevo-off sh -c 'echo 1 > /proc/sys/net/ipv4/icmp_echo_ignore_all'
+}
+
 display() {
   if [ -z "${DISPLAY:-}" ]; then xvfb-run -a -s "-screen 0 1024x768x24" "$@"; else "$@"; fi
 }
@@ -59,6 +72,7 @@ case "${1:-}" in
     install_packages
     build
     setup
+    offline_server
     runner=$(ls -d ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net472)
     cd "$app"
     display mono "$runner/xunit.console.exe" "$root/tests/bin/Debug/net48/Jalmevo.Tests.dll" -parallel none -noshadow

@@ -95,12 +95,17 @@ Module Ui
         Return Run(Function() Forms.login)
     End Function
 
-    ' Closes every form the program left open, so that each test starts from none.
+    ' Ends every form the program left, hidden or not, so that each test starts from none.
     Sub CloseAll()
         Run(Sub()
                 For Each open As Form In Application.OpenForms.Cast(Of Form).ToArray()
                     open.Dispose()
                 Next
+                Forms.login = Nothing
+                Forms.cadastro = Nothing
+                Forms.recuperarsenha = Nothing
+                Forms.principal = Nothing
+                Forms.localiza = Nothing
             End Sub)
     End Sub
 End Module
