@@ -75,7 +75,10 @@ case "${1:-}" in
     offline_server
     runner=$(ls -d ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net472)
     cd "$app"
-    display mono "$runner/xunit.console.exe" "$root/tests/bin/Debug/net48/Jalmevo.Tests.dll" -parallel none -noshadow
+    # A home of their own, so that the tests leave the user's saved login, registry and service alone.
+    HOME=$(mktemp -d) display mono "$runner/xunit.console.exe" Jalmevo.Tests.dll -parallel none -noshadow | tee /tmp/jalmevo-tests.log
+    awk '/Total: / { gsub(",", ""); print $3 - $5 - $7 - $9 " passed, " $5 + $7 " failed" }' /tmp/jalmevo-tests.log
+    grep -q "Errors: 0, Failed: 0" /tmp/jalmevo-tests.log
     ;;
   start)
     install_packages
