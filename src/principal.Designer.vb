@@ -23,7 +23,6 @@ Partial Class principal
         '
         'principal
         '
-        Me.ClientSize = New System.Drawing.Size(735, 455)
         Me.Controls.Add(Me.Label33)
         Me.Label33.BringToFront()
         Me.Name = "principal"
