@@ -20,7 +20,7 @@ install_packages() {
 }
 
 build() {
-  dotnet build -nologo -v q "${JALMEVO_PROJECT:-tests/Jalmevo.Tests.vbproj}"
+  dotnet build -nologo -v q tests/Jalmevo.Tests.vbproj
   dotnet build -nologo -v q stubs/WebHost/WebHost.vbproj -o "$root/stubs/WebHost/bin/out"
   gcc -O2 -o "$app/JalmeVo.exe" stubs/native/service.c
   for name in JalmeVoLSP.exe JalmeVoLSP.64exe.exe sc JalmevoUpdate.exe; do
