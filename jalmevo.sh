@@ -76,7 +76,7 @@ case "${1:-}" in
     runner=$(ls -d ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net472)
     cd "$app"
     # A home of their own, so that the tests leave the user's saved login, registry and service alone.
-    HOME=$(mktemp -d) display mono "$runner/xunit.console.exe" Jalmevo.Tests.dll -parallel none -noshadow | tee /tmp/jalmevo-tests.log
+    HOME=$(mktemp -d) display mono "$runner/xunit.console.exe" Jalmevo.Tests.dll -parallel none -noshadow | tee /tmp/jalmevo-tests.log || true
     awk '/Total: / { gsub(",", ""); print $3 - $5 - $7 - $9 " passed, " $5 + $7 " failed" }' /tmp/jalmevo-tests.log
     grep -q "Errors: 0, Failed: 0" /tmp/jalmevo-tests.log
     ;;
