@@ -10,6 +10,9 @@ Public Class PrincipalTests
     ' The test host that jalmevo.sh sets up in a network namespace: it doesn't answer pings.
     Public Const OfflineServer As String = "198.18.1.2"
 
+    ' A window that closed itself through Finalize keeps its timers: they are stopped at the end.
+    Private opened As principal
+
     Public Sub New()
         Global.Jalmevo.My.MySettings.Default.lang = "ptbr"
         Db.Query("DELETE FROM servidores")
@@ -19,6 +22,13 @@ Public Class PrincipalTests
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
+        If opened IsNot Nothing Then
+            Ui.Run(Sub()
+                       For Each timer As Timer In {opened.Timer1, opened.Timer2, opened.Timer3, opened.Timer4, opened.Timer5widecap}
+                           timer.Dispose()
+                       Next
+                   End Sub)
+        End If
         Ui.CloseAll()
         servidorbd = "dbserver.example"
         For Each name As String In {"cl", "DirectCap"}
@@ -37,7 +47,8 @@ Public Class PrincipalTests
                    form.Button4.PerformClick()
                End Sub)
         Assert.True(Ui.WaitFor(Function() Forms.principal.Visible AndAlso Forms.principal.Label15.Text = username))
-        Return Ui.Run(Function() Forms.principal)
+        opened = Ui.Run(Function() Forms.principal)
+        Return opened
     End Function
 
     Private Sub SelectServer(ByVal form As principal, ByVal name As String)
