@@ -25,7 +25,7 @@ Public Class PrincipalTests
         If opened IsNot Nothing Then
             Ui.Run(Sub()
                        For Each timer As Timer In {opened.Timer1, opened.Timer2, opened.Timer3, opened.Timer4, opened.Timer5widecap}
-                           timer.Dispose()
+                           timer.Stop()
                        Next
                    End Sub)
         End If
@@ -179,7 +179,7 @@ Public Class PrincipalTests
         Db.Query("UPDATE online SET cod=cod+100000 WHERE usuario='t_main_twice'")
         Ui.Run(Sub() form.Timer3.Interval = 100)
         Assert.Equal("você se conectou em outro local", Ui.Answer())
-        Assert.True(Ui.WaitFor(Function() Not form.Visible))
+        Assert.True(Ui.WaitFor(Function() form.IsDisposed))
     End Sub
 
     <Fact>
