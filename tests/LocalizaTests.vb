@@ -44,12 +44,7 @@ Public Class LocalizaTests
 
     Private Sub LogIn()
         Db.AddUser("t_find_game")
-        Dim form As login = Ui.StartLogin()
-        Ui.Run(Sub()
-                   form.TextBox1.Text = "t_find_game"
-                   form.TextBox2.Text = "segredo"
-                   form.Button4.PerformClick()
-               End Sub)
+        Ui.LogIn(Ui.StartLogin(), "t_find_game", "segredo")
         Assert.True(Ui.WaitFor(Function() Forms.localiza.Visible))
     End Sub
 

@@ -13,20 +13,11 @@ Public Class LoginTests
         Ui.CloseAll()
     End Sub
 
-    Private Sub LogIn(ByVal form As login, ByVal username As String, ByVal password As String, Optional ByVal save As Boolean = False)
-        Ui.Run(Sub()
-                   form.TextBox1.Text = username
-                   form.TextBox2.Text = password
-                   form.CheckBox1.Checked = save
-               End Sub)
-        Ui.Begin(Sub() form.Button4.PerformClick())
-    End Sub
-
     <Fact>
     Public Sub AGoodLoginOpensTheMainWindowWithTheAccountLabels()
         ' login takes the gold flag from the vip column (Item 7 of its SELECT).
         Db.AddUser("t_login_ok", vip:="sim")
-        LogIn(Ui.StartLogin(), "t_login_ok", "segredo")
+        Ui.LogIn(Ui.StartLogin(), "t_login_ok", "segredo")
         Assert.True(Ui.WaitFor(Function() Forms.principal.Visible AndAlso Forms.principal.Label15.Text <> ""))
         Ui.Run(Sub()
                    Assert.Equal("t_login_ok", Forms.principal.Label11.Text)
@@ -44,15 +35,15 @@ Public Class LoginTests
         Db.AddUser("t_login_unverified", verified:="nao")
         Db.AddUser("t_login_ok")
         Dim form As login = Ui.StartLogin()
-        LogIn(form, "t_login_ok", "errada")
+        Ui.LogIn(form, "t_login_ok", "errada")
         Assert.Equal("Senha incorreta!", Ui.Answer())
-        LogIn(form, "t_login_nobody", "segredo")
+        Ui.LogIn(form, "t_login_nobody", "segredo")
         Assert.Equal("Conta não cadastrada", Ui.Answer())
-        LogIn(form, "", "")
+        Ui.LogIn(form, "", "")
         Assert.Equal("Conta não cadastrada", Ui.Answer())
-        LogIn(form, "t_login_expired", "segredo")
+        Ui.LogIn(form, "t_login_expired", "segredo")
         Assert.Equal("Sua conta expirou", Ui.Answer())
-        LogIn(form, "t_login_unverified", "segredo")
+        Ui.LogIn(form, "t_login_unverified", "segredo")
         Assert.Equal("Seu email nao foi verificado", Ui.Answer())
         Assert.True(Ui.WaitFor(Function() form.IsDisposed))
     End Sub
@@ -60,7 +51,7 @@ Public Class LoginTests
     <Fact>
     Public Sub SavePasswordFillsLoginAndPasswordOnTheNextStart()
         Db.AddUser("t_login_saved")
-        LogIn(Ui.StartLogin(), "t_login_saved", "segredo", save:=True)
+        Ui.LogIn(Ui.StartLogin(), "t_login_saved", "segredo", save:=True)
         Assert.True(Ui.WaitFor(Function() Forms.principal.Visible))
         Ui.CloseAll()
         Global.Jalmevo.My.MySettings.Default.Save()

@@ -40,12 +40,7 @@ Public Class PrincipalTests
 
     Private Function LogIn(ByVal username As String, Optional ByVal vip As String = "nao") As principal
         Db.AddUser(username, vip:=vip)
-        Dim form As login = Ui.StartLogin()
-        Ui.Run(Sub()
-                   form.TextBox1.Text = username
-                   form.TextBox2.Text = "segredo"
-                   form.Button4.PerformClick()
-               End Sub)
+        Ui.LogIn(Ui.StartLogin(), username, "segredo")
         Assert.True(Ui.WaitFor(Function() Forms.principal.Visible AndAlso Forms.principal.Label15.Text = username))
         opened = Ui.Run(Function() Forms.principal)
         Return opened

@@ -95,6 +95,17 @@ Module Ui
         Return Run(Function() Forms.login)
     End Function
 
+    ' Fills login and password as a user types them and clicks Logar, without waiting: a refused
+    ' login answers with a MsgBox.
+    Sub LogIn(ByVal form As login, ByVal username As String, ByVal password As String, Optional ByVal save As Boolean = False)
+        Run(Sub()
+                form.TextBox1.Text = username
+                form.TextBox2.Text = password
+                form.CheckBox1.Checked = save
+            End Sub)
+        Begin(Sub() form.Button4.PerformClick())
+    End Sub
+
     ' Ends every form the program left, hidden or not, so that each test starts from none.
     Sub CloseAll()
         Run(Sub()
