@@ -1,7 +1,7 @@
 #!/usr/bin/env bash
 # Builds, tests and starts the launcher under Mono on Debian, with MariaDB and the stand-ins of stubs/.
-#   ./jalmevo.sh test    install what is missing, set up, build, run the tests
-#   ./jalmevo.sh start   set up, build, start the launcher (under Xvfb where there is no display)
+#   ./jalmevo.sh test    install what is missing, build, set up, run the tests
+#   ./jalmevo.sh start   install what is missing, build, set up, start the launcher (under Xvfb where there is no display)
 set -euo pipefail
 cd "$(dirname "$0")"
 root=$PWD

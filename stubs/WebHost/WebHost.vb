@@ -1,4 +1,5 @@
-' Stand-in web host on 127.0.0.1:80 for the host names the launcher calls:
+' Stand-in web host on port 80 (every address of this machine; /etc/hosts points the launcher's
+' host names at 127.0.0.1), whatever host name is asked for:
 '   /funcao/bd.php   the database server's address, from the setting "dbserver" in WebHost.exe.config
 '   any other path   the caller's address, as the what-is-my-IP page answers
 Imports System.Configuration
