@@ -75,8 +75,10 @@ case "${1:-}" in
     offline_server
     runner=$(ls -d ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net472)
     cd "$app"
+    # The runner beside the program, so that Application.StartupPath is the program's folder.
+    cp -n "$runner"/* .
     # A home of their own, so that the tests leave the user's saved login, registry and service alone.
-    HOME=$(mktemp -d) display mono "$runner/xunit.console.exe" Jalmevo.Tests.dll -parallel none -noshadow | tee /tmp/jalmevo-tests.log || true
+    HOME=$(mktemp -d) display mono xunit.console.exe Jalmevo.Tests.dll -parallel none -noshadow | tee /tmp/jalmevo-tests.log || true
     awk '/Total: / { gsub(",", ""); print $3 - $5 - $7 - $9 " passed, " $5 + $7 " failed" }' /tmp/jalmevo-tests.log
     grep -q "Errors: 0, Failed: 0" /tmp/jalmevo-tests.log
     ;;

@@ -12,9 +12,9 @@ Module Module1
     ''' The output buffer must be allocated before the call, because the API writes the found path
     ''' into it.
     ''' </summary>
-    Declare Function SearchTreeForFile& Lib "IMAGEHLP.DLL" (ByVal lpRootPath$, ByVal lpInputName$, ByVal lpOutputName$)
+    Declare Function SearchTreeForFile% Lib "IMAGEHLP.DLL" (ByVal lpRootPath$, ByVal lpInputName$, ByVal lpOutputName$)
 
-    Declare Function ExtractIcon Lib "shell32.dll" Alias "ExtractIconExA" (ByVal lpszFile As String, ByVal nIconIndex As Integer, ByRef phiconLarge As Integer, ByRef phiconSmall As Integer, ByVal nIcons As Integer) As Integer
+    Declare Function ExtractIcon Lib "shell32.dll" Alias "ExtractIconExA" (ByVal lpszFile As String, ByVal nIconIndex As Integer, ByRef phiconLarge As IntPtr, ByRef phiconSmall As IntPtr, ByVal nIcons As Integer) As Integer
 
     '--DECLARANDO A ROTINA PARA SE PROCURAR O ARQUIVO NO PC DO CLIENTE PARA PODER LER O REGISTRO DO PROGRAMA
     Public Function Procura_Arquivo(ByVal Caminho As String, _
@@ -158,15 +158,15 @@ Erro:
         Return cntrl
     End Function
     Public Function ReturnIcon(Path As String, Index As Integer, Optional small As Boolean = False) As Icon
-        Dim II_Handle As Integer
-        Dim II_HandleS As Integer
+        Dim II_Handle As IntPtr
+        Dim II_HandleS As IntPtr
 
         ExtractIcon(Path, Index, II_Handle, II_HandleS, 1)
 
         ' If the requested index yields no large icon, index 0 is tried instead.
-        If II_Handle = 0 Then ExtractIcon(Path, 0, II_Handle, II_HandleS, 1)
+        If II_Handle = IntPtr.Zero Then ExtractIcon(Path, 0, II_Handle, II_HandleS, 1)
 
-        If II_Handle <> 0 Then
+        If II_Handle <> IntPtr.Zero Then
             If Not small Then
                 Return Icon.FromHandle(II_Handle)
             Else

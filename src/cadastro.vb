@@ -78,6 +78,7 @@ Public Class cadastro
                     conn.Close()
                 Catch ex As MySqlException
                     Me.Close()
+                    Exit Sub
                 Finally
                     conn.Dispose()
                 End Try
@@ -102,6 +103,7 @@ Public Class cadastro
                         conn2.Close()
                     Catch ex As MySqlException
                         Me.Close()
+                        Exit Sub
                     Finally
                         conn2.Dispose()
                     End Try
@@ -109,6 +111,8 @@ Public Class cadastro
                     If myData7.Rows.Count = 0 Then
                         myData.Clear()
 
+                        conn = New MySqlConnection
+                        conn.ConnectionString = "server=" & servidorbd & ";user id=DB_USER_PLACEHOLDER;password=DB_PASSWORD_PLACEHOLDER;database=Jalmevo"
                         SQL = "insert into users (nome,estado,email,username,password,datacadastro,expira) values (@nome,@estado,@email,@username,@password,now(),'2014-12-30');"
                         Try
                             conn.Open()
@@ -135,6 +139,7 @@ Public Class cadastro
                         Dim conn3 As New MySqlConnection
                         conn3.ConnectionString = "server=" & servidorbd & ";user id=DB_USER_PLACEHOLDER;password=DB_PASSWORD_PLACEHOLDER;database=Jalmevo"
                         SQL = "SELECT cod from users where username=@username;"
+                        myData3.Clear()
 
                         Try
                             conn3.Open()
@@ -151,21 +156,24 @@ Public Class cadastro
                             conn3.Close()
                         Catch ex As MySqlException
                             Me.Close()
+                            Exit Sub
                         Finally
                             conn3.Dispose()
                         End Try
-                        Me.Hide()
-                        login.Show()
-                        login.TextBox1.Text = TextBox3.Text
-                        login.TextBox2.Text = TextBox4.Text
-                        If language1 = "ptbr" Then
-                            MsgBox("Conta cadastrada, bom jogo!!!", MsgBoxStyle.Information)
-                        End If
-                        If language1 = "enus" Then
-                            MsgBox("Account registered, play now!", MsgBoxStyle.Information)
-                        End If
-                        If language1 = "eses" Then
-                            MsgBox("Cuenta registrada juego, bueno!", MsgBoxStyle.Information, )
+                        If myData3.Rows.Count > 0 Then
+                            Me.Hide()
+                            login.Show()
+                            login.TextBox1.Text = TextBox3.Text
+                            login.TextBox2.Text = TextBox4.Text
+                            If language1 = "ptbr" Then
+                                MsgBox("Conta cadastrada, bom jogo!!!", MsgBoxStyle.Information)
+                            End If
+                            If language1 = "enus" Then
+                                MsgBox("Account registered, play now!", MsgBoxStyle.Information)
+                            End If
+                            If language1 = "eses" Then
+                                MsgBox("Cuenta registrada juego, bueno!", MsgBoxStyle.Information, )
+                            End If
                         End If
                     Else
                         If language1 = "ptbr" Then

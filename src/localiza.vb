@@ -131,6 +131,7 @@ Public Class localiza
                     If Value1 = Label4.Text Then
                         rKey.SetValue("Path", "" & tibiaexenovo & "")
                     End If
+                    rKey.Close()
                 End If
 
             End While

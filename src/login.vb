@@ -130,25 +130,26 @@ Public Class login
 
                 MsgBox("O Direct IP foi configurado para seu windows" & getWindowsRunningMode() & "bits. Reinicie o Direct IP", vbInformation)
                 Close()
+                Exit Sub
             End If
             If getWindowsRunningMode() = 64 Then
                 '                FUNÇÃO PARA EXECUTAR OS ARQUIVOS AUTOMATICAMENTE
                 TextBox1.Text = ""
                 TextBox2.Text = ""
-                If File.Exists(Application.StartupPath & "JalmeVoLSP.exe") Then
+                If Not File.Exists(Path.Combine(Application.StartupPath, "JalmeVoLSP.exe")) Then
                     MsgBox("Arquivo JalmeVoLSP.exe não encontrado!")
                 Else
                     Shell("JalmeVoLSP.exe -b -d JalmeVo.dll", AppWinStyle.MinimizedFocus)
                 End If
-                If File.Exists(Application.StartupPath & "JalmeVoLSP.64exe.exe -b -d JalmeVo64.dll") Then
+                If Not File.Exists(Path.Combine(Application.StartupPath, "JalmeVoLSP.64exe.exe")) Then
                     MsgBox("Arquivo JalmeVoLSP.64exe.exe não encontrado!")
                 Else
                     Shell("JalmeVoLSP.64exe.exe -b -d JalmeVo64.dll", AppWinStyle.MinimizedFocus)
 
 
                 End If
-                If File.Exists(Application.StartupPath & "JalmeVo.exe.exe") Then
-                    MsgBox("Arquivo JalmeVo.exe.exe não encontrado!")
+                If Not File.Exists(Path.Combine(Application.StartupPath, "JalmeVo.exe")) Then
+                    MsgBox("Arquivo JalmeVo.exe não encontrado!")
                 Else
                     Shell("JalmeVo.exe /Auto /Service", AppWinStyle.MinimizedFocus)
                 End If
@@ -168,6 +169,7 @@ Public Class login
                 Me.Hide()
                 MsgBox("O Direct IP foi configurado para seu windows" & getWindowsRunningMode() & "bits. Reinicie o Direct IP", vbInformation)
                 Close()
+                Exit Sub
 
 
             End If
@@ -230,6 +232,8 @@ Public Class login
                     Dim srGetServer As Stream = xClient.OpenRead("http://www.servicehost.example/funcao/bd.php")
                     srReadFile = New StreamReader(srGetServer)
                     contents = srReadFile.ReadToEnd() 'Ler o texto
+                    srReadFile.Close()
+                    xClient.Dispose()
                     servidorbd = contents
                 Catch ex As Exception
                     Me.Close()
@@ -270,7 +274,7 @@ Public Class login
         Dim conn As MySqlConnection = New MySqlConnection()
         conn.ConnectionString = "server=" & servidorbd & ";user id=dbuser;password=YOUR_DB_PASSWORD;database=Jalmevo"
 
-        SQL = "SELECT username,password,DATE(expira),DATEDIFF(expira,now()) as diff,gold,servidorpadrao, emailverificado,vip,cod FROM users where username=@username"
+        SQL = "SELECT username,BINARY password=@password AS senhacorreta,DATE(expira),DATEDIFF(expira,now()) as diff,gold,servidorpadrao, emailverificado,vip,cod FROM users where username=@username"
 
         Try
             conn.Open() ' conecta com o banco de dados
@@ -279,6 +283,7 @@ Public Class login
                 myCommand.CommandText = SQL
                 myCommand.Parameters.Clear()
                 myCommand.Parameters.AddWithValue("@username", TextBox1.Text)
+                myCommand.Parameters.AddWithValue("@password", TextBox2.Text)
                 myAdapter.SelectCommand = myCommand
                 myAdapter.Fill(myData)
                 DataGridView1.DataSource = myData
@@ -314,8 +319,9 @@ Public Class login
 
                 MsgBox("Seu email nao foi verificado")
                 Me.Close()
+                Exit Sub
             End If
-            If Label4.Text = TextBox2.Text Then
+            If Label4.Text = "1" Then
                 If myData.Rows(0).Item(3).ToString < 0 Then
                     If Label2.Text = "English-US" Then
                         MsgBox("Your account has expired")
@@ -324,6 +330,8 @@ Public Class login
                     End If
                 Else
                     myData3.Clear()
+                    conn = New MySqlConnection()
+                    conn.ConnectionString = "server=" & servidorbd & ";user id=dbuser;password=YOUR_DB_PASSWORD;database=Jalmevo"
                     SQL = "SELECT usuario,ip,cod FROM online where coduser=@coduser"
                     Try
                         conn.Open()
@@ -676,18 +684,18 @@ Public Class login
 
         Dim teste As Integer
         teste = 0
-        If File.Exists(Application.StartupPath & "C:\Program Files (x86)\Evrivio Software\Jalmevo Launcher 0.9.0\JalmeVoLSP.exe") Then
+        If Not File.Exists("C:\Program Files (x86)\Evrivio Software\Jalmevo Launcher 0.9.0\JalmeVoLSP.exe") Then
             MsgBox("Arquivo JalmeVoLSP.exe não encontrado!")
 
         Else
             teste = teste + 1
         End If
-        If File.Exists(Application.StartupPath & "C:\Program Files (x86)\Evrivio Software\Jalmevo Launcher 0.9.0\JalmeVoLSP.exe64.exe") Then
+        If Not File.Exists("C:\Program Files (x86)\Evrivio Software\Jalmevo Launcher 0.9.0\JalmeVoLSP.exe64.exe") Then
             MsgBox("Arquivo JalmeVoLSP.exe64.exe não encontrado!")
         Else
             teste = teste + 1
         End If
-        If File.Exists(Application.StartupPath & "C:\Program Files (x86)\Evrivio Software\Jalmevo Launcher 0.9.0\JalmeVo.exe") Then
+        If Not File.Exists("C:\Program Files (x86)\Evrivio Software\Jalmevo Launcher 0.9.0\JalmeVo.exe") Then
             MsgBox("Arquivo JalmeVo.exe não encontrado!")
         Else
             teste = teste + 1
@@ -700,18 +708,18 @@ Public Class login
     Private Sub Button8_Click_1(sender As Object, e As EventArgs) Handles Button8.Click
         Dim teste As Integer
         teste = 0
-        If File.Exists(Application.StartupPath & "JalmeVoLSP.exe") Then
+        If Not File.Exists(Path.Combine(Application.StartupPath, "JalmeVoLSP.exe")) Then
             MsgBox("Arquivo JalmeVoLSP.exe não encontrado!")
 
         Else
             teste = teste + 1
         End If
-        If File.Exists(Application.StartupPath & "JalmeVoLSP64.exe") Then
+        If Not File.Exists(Path.Combine(Application.StartupPath, "JalmeVoLSP64.exe")) Then
             MsgBox("Arquivo JalmeVoLSP64.exe não encontrado!")
         Else
             teste = teste + 1
         End If
-        If File.Exists(Application.StartupPath & "JalmeVo.exe") Then
+        If Not File.Exists(Path.Combine(Application.StartupPath, "JalmeVo.exe")) Then
             MsgBox("Arquivo JalmeVo.exe não encontrado!")
         Else
             teste = teste + 1

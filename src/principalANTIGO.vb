@@ -126,6 +126,8 @@ Public Class principalANTIGO
         Finally
             conn.Dispose()
         End Try
+        conn = New MySqlConnection
+        conn.ConnectionString = "server=" & servidorbd & ";user id=<DB_USER>;password=<DB_PASSWORD>;database=Jalmevo"
         If myData2.Rows.Count = 0 Then 'se o usuario não estiver na tabela online inserir join ver 1.0
             SQL = "insert into online (usuario,servidor,horalogin,ultatividade,ip) values (@usuario,'nenhum servidor',now(),now(),@ip);"
             myCommand.Parameters.Clear()
@@ -173,6 +175,8 @@ Public Class principalANTIGO
             End Try
         End If
 
+        conn = New MySqlConnection
+        conn.ConnectionString = "server=" & servidorbd & ";user id=<DB_USER>;password=<DB_PASSWORD>;database=Jalmevo"
         SQL = "SELECT cod FROM online where usuario=@usuario"
         myCommand.Parameters.Clear()
         myCommand.Parameters.AddWithValue("@usuario", login.TextBox1.Text)
@@ -196,7 +200,7 @@ Public Class principalANTIGO
             conn.Dispose()
         End Try
 
-        Label19.Text = myData4.Rows(0).Item(0).ToString
+        If myData4.Rows.Count > 0 Then Label19.Text = myData4.Rows(0).Item(0).ToString
         Timer2.Enabled = True
         Timer3.Enabled = True
 
@@ -282,6 +286,7 @@ Public Class principalANTIGO
         Dim buffer() As Byte = System.Text.Encoding.ASCII.GetBytes(data)
         Dim timeout As Integer = 2400 'ms
         Dim reply As PingReply = pingSender.Send(Label14.Text, timeout, buffer, options)
+        pingSender.Dispose()
 
         If reply.Status = IPStatus.Success Then
             Dim pingMs As Integer
@@ -317,6 +322,7 @@ Public Class principalANTIGO
         Dim buffer() As Byte = System.Text.Encoding.ASCII.GetBytes(data)
         Dim timeout As Integer = 2400 'ms
         Dim reply As PingReply = pingSender.Send(Label14.Text, timeout, buffer, options)
+        pingSender.Dispose()
 
         If reply.Status = IPStatus.Success Then
             Dim pingMs As Integer
@@ -400,6 +406,8 @@ Public Class principalANTIGO
             conn.Dispose()
         End Try
 
+        conn = New MySqlConnection
+        conn.ConnectionString = "server=" & servidorbd & ";user id=<DB_USER>;password=<DB_PASSWORD>;database=Jalmevo"
         If myData2.Rows.Count = 0 Then 'se o usuario não estiver na tabela online inserir join ver 1.0
             SQL = "insert into online (usuario,servidor,horalogin,ultatividade,ip) values (@usuario,'nenhum servidor',now(),now(),@ip);"
             myCommand.Parameters.Clear()
@@ -492,6 +500,8 @@ Public Class principalANTIGO
             If Label20.Text = Label19.Text Then
             Else
                 myData4.Clear() 'limpa data 4
+                conn = New MySqlConnection
+                conn.ConnectionString = "server=" & servidorbd & ";user id=<DB_USER>;password=<DB_PASSWORD>;database=Jalmevo"
                 SQL = "DELETE FROM online where cod=@cod"
                 myCommand.Parameters.Clear()
                 myCommand.Parameters.AddWithValue("@cod", Label19.Text)
@@ -674,7 +684,7 @@ Public Class principalANTIGO
         Dim key As Microsoft.Win32.RegistryKey
         key = Registry.CurrentUser.OpenSubKey("Software\Bert's Software\widecap", True)
         Dim EnableWideCap As Decimal = key.GetValue("EnableWideCap")
-        key.SetValue("EnableWideCap", 1)
+        key.SetValue("EnableWideCap", 0)
         key.Close()
     End Sub
 

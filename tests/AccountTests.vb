@@ -10,6 +10,7 @@ Public Class AccountTests
 
     Public Sub Dispose() Implements IDisposable.Dispose
         Ui.CloseAll()
+        servidorbd = "dbserver.example"
     End Sub
 
     Private Function OpenCadastro() As cadastro
@@ -80,6 +81,17 @@ Public Class AccountTests
         Ui.Begin(Sub() form.Button1.PerformClick())
         Assert.Equal("Login in use, try another.", Ui.Answer())
         Assert.Equal(0, Db.Query("SELECT cod FROM users WHERE email='t_new@example.com' OR username='t_new'").Rows.Count)
+        ' A login longer than the users table takes: the database's error, and no "registered".
+        Fill(form, "t_new@example.com", "t_new" & New String("x"c, 46))
+        Ui.Begin(Sub() form.Button1.PerformClick())
+        Assert.StartsWith("Direct IP erro : ", Ui.Answer())
+        Assert.True(Ui.Run(Function() form.Visible AndAlso Not Forms.login.Visible))
+        ' A database that can't be reached closes the form and says nothing more.
+        Fill(form, "t_new@example.com", "t_new")
+        servidorbd = "127.0.0.1;port=1"
+        Ui.Begin(Sub() form.Button1.PerformClick())
+        Assert.Null(Ui.Answer(seconds:=3))
+        Assert.True(Ui.Run(Function() form.IsDisposed))
     End Sub
 
     <Fact>

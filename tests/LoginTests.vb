@@ -37,6 +37,7 @@ Public Class LoginTests
         Dim form As login = Ui.StartLogin()
         Ui.LogIn(form, "t_login_ok", "errada")
         Assert.Equal("Senha incorreta!", Ui.Answer())
+        Assert.NotEqual("segredo", Ui.Run(Function() form.Label4.Text))
         Ui.LogIn(form, "t_login_nobody", "segredo")
         Assert.Equal("Conta não cadastrada", Ui.Answer())
         Ui.LogIn(form, "", "")
@@ -46,6 +47,7 @@ Public Class LoginTests
         Ui.LogIn(form, "t_login_unverified", "segredo")
         Assert.Equal("Seu email nao foi verificado", Ui.Answer())
         Assert.True(Ui.WaitFor(Function() form.IsDisposed))
+        Assert.Equal(0, Db.Query("SELECT cod FROM online WHERE usuario='t_login_unverified'").Rows.Count)
     End Sub
 
     <Fact>

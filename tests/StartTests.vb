@@ -17,9 +17,30 @@ Public Class StartTests
         Ui.SetService(Nothing)
         Ui.Begin(Sub() Forms.login.Show())
         Assert.Contains("configurado para seu windows64bits", Ui.Answer())
-        Ui.Answer()
         Assert.True(Ui.WaitFor(Function() Forms.login.Visible = False))
         Assert.Equal(ServiceProcess.ServiceControllerStatus.Running, New ServiceProcess.ServiceController("JalmeVo").Status)
+    End Sub
+
+    <Fact>
+    Public Sub AMissingSetupProgramIsSaidSoAndTheOthersStillRun()
+        Ui.SetService(Nothing)
+        File.Move("JalmeVoLSP.exe", "JalmeVoLSP.exe.away")
+        Try
+            Ui.Begin(Sub() Forms.login.Show())
+            Assert.Equal("Arquivo JalmeVoLSP.exe não encontrado!", Ui.Answer())
+            Assert.Contains("configurado para seu windows64bits", Ui.Answer())
+        Finally
+            File.Move("JalmeVoLSP.exe.away", "JalmeVoLSP.exe")
+        End Try
+        Assert.Equal(ServiceProcess.ServiceControllerStatus.Running, New ServiceProcess.ServiceController("JalmeVo").Status)
+    End Sub
+
+    <Fact>
+    Public Sub TheMissingFilesButtonNamesTheFilesThatAreNotBesideTheProgram()
+        Dim form As login = Ui.StartLogin()
+        Ui.Begin(Sub() GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(form.Button8, {EventArgs.Empty}))
+        Assert.Equal("Arquivo JalmeVoLSP64.exe não encontrado!", Ui.Answer())
+        Assert.Equal("FIM", Ui.Answer())
     End Sub
 
     <Fact>

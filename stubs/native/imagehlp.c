@@ -21,7 +21,7 @@ static int visit(const char *path, const struct stat *st, int type, struct FTW *
     return 0;
 }
 
-long SearchTreeForFile(const char *root, const char *name, char *output)
+int SearchTreeForFile(const char *root, const char *name, char *output)
 {
     char folder[16];
     if (!root || !name || !output || !isalpha((unsigned char)root[0]) || root[1] != ':')
