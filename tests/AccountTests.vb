@@ -1,4 +1,4 @@
-' Jobs 4 and 5: creating an account (cadastro) and recovering a password (recuperarsenha).
+' Creating an account (cadastro) and recovering a password (recuperarsenha).
 <Collection("forms")>
 Public Class AccountTests
     Implements IDisposable

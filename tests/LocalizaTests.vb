@@ -1,7 +1,7 @@
 Imports System.IO
 Imports Microsoft.Win32
 
-' Job 14: locating the game for a proxifier profile whose file is missing.
+' Locating the game for a proxifier profile whose file is missing.
 <Collection("forms")>
 Public Class LocalizaTests
     Implements IDisposable

@@ -1,5 +1,5 @@
 
-' Jobs 2, 3 and 15: the language buttons, logging in, the saved password and login's close button.
+' The language buttons, logging in, the saved password and login's close button.
 <Collection("forms")>
 Public Class LoginTests
     Implements IDisposable

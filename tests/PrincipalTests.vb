@@ -2,7 +2,7 @@ Imports System.IO
 Imports System.Reflection
 Imports Microsoft.Win32
 
-' Jobs 6 to 13: the main window, as login opens it.
+' The main window, as login opens it.
 <Collection("forms")>
 Public Class PrincipalTests
     Implements IDisposable

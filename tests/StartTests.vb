@@ -1,7 +1,7 @@
 Imports System.IO
 Imports PCProxyLib
 
-' Job 1: the start (login_Load), with GetDataController's handshake.
+' The start (login_Load), with GetDataController's handshake.
 <Collection("forms")>
 Public Class StartTests
     Implements IDisposable
