@@ -55,8 +55,8 @@ Public Class cadastro
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         Button1.Enabled = False
         Button1.Text = "....."
-        For Each address As String In New String() {"" & TextBox2.Text & ""}
-            If RegexUtilities.IsValidEmail(address) = True Then
+        For Each address As String In New String() {TextBox2.Text}
+            If RegexUtilities.IsValidEmail(address) Then
 
 
                 myData7.Clear()

@@ -20,8 +20,6 @@ Public Class localiza
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         Timer1.Enabled = False
         Dim tibiaexe As String = Label6.Text
-        Dim tibiaexefile As String = System.IO.Path.GetFileName(tibiaexe)
-        tibiaexefile = tibiaexefile.Split(New [Char]() {" "c})(0)
 
         ' Takes the first backslash-free run ending in ".exe", so "C:\Games\tibia.exe" gives
         ' "tibia.exe"; the match is case-sensitive, and ".bin" is tried only when none matches.
@@ -31,7 +29,6 @@ Public Class localiza
         End If
 
         Dim max As Integer
-        Dim v As String
         max = 10000
         Dim odometer As Integer = 0
         pb.Value = 0
@@ -50,54 +47,53 @@ Public Class localiza
         Next
 
 
-        v = exe1
         ' Later drives are tried only while the result is still empty, so the first drive that
         ' returns a path wins.
-        Dim tibiaexenovo As String = Procura_Arquivo("c:\", "" & v & "")
+        Dim tibiaexenovo As String = Procura_Arquivo("c:\", exe1)
         If tibiaexenovo = "" Then
-            tibiaexenovo = Procura_Arquivo("d:\", "" & v & "")
+            tibiaexenovo = Procura_Arquivo("d:\", exe1)
         End If
         If tibiaexenovo = "" Then
-            tibiaexenovo = Procura_Arquivo("e:\", "" & v & "")
+            tibiaexenovo = Procura_Arquivo("e:\", exe1)
         End If
         If tibiaexenovo = "" Then
-            tibiaexenovo = Procura_Arquivo("f:\", "" & v & "")
+            tibiaexenovo = Procura_Arquivo("f:\", exe1)
         End If
         If tibiaexenovo = "" Then
-            tibiaexenovo = Procura_Arquivo("g:\", "" & v & "")
+            tibiaexenovo = Procura_Arquivo("g:\", exe1)
         End If
         If tibiaexenovo = "" Then
-            tibiaexenovo = Procura_Arquivo("h:\", "" & v & "")
+            tibiaexenovo = Procura_Arquivo("h:\", exe1)
         End If
         If tibiaexenovo = "" Then
-            tibiaexenovo = Procura_Arquivo("i:\", "" & v & "")
+            tibiaexenovo = Procura_Arquivo("i:\", exe1)
         End If
         If tibiaexenovo = "" Then
-            tibiaexenovo = Procura_Arquivo("j:\", "" & v & "")
+            tibiaexenovo = Procura_Arquivo("j:\", exe1)
         End If
         If tibiaexenovo = "" Then
-            tibiaexenovo = Procura_Arquivo("l:\", "" & v & "")
+            tibiaexenovo = Procura_Arquivo("l:\", exe1)
         End If
         If tibiaexenovo = "" Then
-            tibiaexenovo = Procura_Arquivo("m:\", "" & v & "")
+            tibiaexenovo = Procura_Arquivo("m:\", exe1)
         End If
         If tibiaexenovo = "" Then
-            tibiaexenovo = Procura_Arquivo("n:\", "" & v & "")
+            tibiaexenovo = Procura_Arquivo("n:\", exe1)
         End If
         If tibiaexenovo = "" Then
-            tibiaexenovo = Procura_Arquivo("o:\", "" & v & "")
+            tibiaexenovo = Procura_Arquivo("o:\", exe1)
         End If
         If tibiaexenovo = "" Then
-            tibiaexenovo = Procura_Arquivo("p:\", "" & v & "")
+            tibiaexenovo = Procura_Arquivo("p:\", exe1)
         End If
         If tibiaexenovo = "" Then
-            tibiaexenovo = Procura_Arquivo("q:\", "" & v & "")
+            tibiaexenovo = Procura_Arquivo("q:\", exe1)
         End If
         If tibiaexenovo = "" Then
-            tibiaexenovo = Procura_Arquivo("x:\", "" & v & "")
+            tibiaexenovo = Procura_Arquivo("x:\", exe1)
         End If
         If tibiaexenovo = "" Then
-            tibiaexenovo = Procura_Arquivo("z:\", "" & v & "")
+            tibiaexenovo = Procura_Arquivo("z:\", exe1)
         End If
 
 
@@ -107,29 +103,24 @@ Public Class localiza
             principal.Show()
         Else
 
-            Dim nearra As String
-            nearra = Label4.Text
-
             Dim m1 As Integer = 0
             Dim zeros As Integer = Nothing
             ' Zero has one digit, so zeros is 8 and key names run "00000000" to "00000059".
             zeros = (m1.ToString("D").Length) + 7
-            Dim mhex1 As Integer = Nothing
-            mhex1 = (m1.ToString("X").Length) + 7
             m1 = 0
             While m1 < 60
                 Dim m1a As String
                 m1a = m1.ToString("D" & zeros.ToString())
 
                 m1 += 1
-                Dim rKey As RegistryKey = Registry.CurrentUser.OpenSubKey("Software\Bert's Software\widecap\Programs\" & m1a & "", True)
+                Dim rKey As RegistryKey = Registry.CurrentUser.OpenSubKey("Software\Bert's Software\widecap\Programs\" & m1a, True)
 
                 ' Missing keys are skipped, and every profile whose ProfileName equals Label4 gets
                 ' the new Path, not just the first.
                 If rKey IsNot Nothing Then
                     Dim Value1 As String = CStr(rKey.GetValue("ProfileName"))
                     If Value1 = Label4.Text Then
-                        rKey.SetValue("Path", "" & tibiaexenovo & "")
+                        rKey.SetValue("Path", tibiaexenovo)
                     End If
                     rKey.Close()
                 End If

@@ -117,7 +117,7 @@ Public Class login
                 If servicestart = "1" Then
                     Dim timeout As TimeSpan
                     Try
-                        timeout = TimeSpan.FromMilliseconds("4000")
+                        timeout = TimeSpan.FromMilliseconds(4000)
 
                         ctl.Start()
                         ctl.WaitForStatus(ServiceControllerStatus.Running, timeout)
@@ -157,7 +157,7 @@ Public Class login
                 If servicestart <> "4" Then
                     Dim timeout As TimeSpan
                     Try
-                        timeout = TimeSpan.FromMilliseconds("4000")
+                        timeout = TimeSpan.FromMilliseconds(4000)
 
                         ctl.Start()
                         ctl.WaitForStatus(ServiceControllerStatus.Running, timeout)
@@ -212,7 +212,7 @@ Public Class login
                     myAdapter.SelectCommand = myCommand
                     myAdapter.Fill(myData7)
                     versaobancodedados = myData7.Rows(0).Item(0)
-                    If versaobancodedados <= "16" Then
+                    If versaobancodedados <= 16 Then
                         versaoantigaexe = myData7.Rows(0).Item(1).ToString
                     Else
                         MsgBox("ATUALIZE SUA VERSAO DO LAUNCHER DIRECT IP!", MsgBoxStyle.Critical, "Direct IP")
@@ -488,7 +488,6 @@ Public Class login
                         principal.Label23.Text = myData.Rows(0).Item(7).ToString
                         principal.Label24.Text = myData.Rows(0).Item(4).ToString
                         principal.Label25.Text = myData.Rows(0).Item(5).ToString
-                        diasDEcredito = 0
                         diasDEcredito = 0
                         If principal.Label23.Text = "nao" Then
                             principal.Label23.ForeColor = Color.Red

@@ -335,7 +335,7 @@ Public Class principalANTIGO
             Me.ping.Text = ""
             Me.ping.ForeColor = Color.Red
             Me.Conectar.Enabled = False
-            Me.Conectar.Text = "SERVIDOR OFFLINE - TENTE OUTRO" + ""
+            Me.Conectar.Text = "SERVIDOR OFFLINE - TENTE OUTRO"
         End If
         Timer1.Enabled = True
 
@@ -564,10 +564,7 @@ Public Class principalANTIGO
                 Dim taAberto As Integer
 
 
-                Dim ProcShell As Integer
-
-
-                ProcShell = Shell("cl.exe -load " & QuoteArgument(Label22.Text) & " -pw <CL_PASSWORD>", AppWinStyle.Hide)
+                Shell("cl.exe -load " & QuoteArgument(Label22.Text) & " -pw <CL_PASSWORD>", AppWinStyle.Hide)
 
                 My.Computer.Audio.Play("c1.wav", AudioPlayMode.WaitToComplete)
                 Me.Conectar.Visible = False
@@ -589,15 +586,13 @@ Public Class principalANTIGO
             desconectar.Visible = True
 
 
-            Dim ProcShell As Integer
-            ProcShell = Shell("cl.exe -load " & QuoteArgument(Label22.Text) & " -pw <CL_PASSWORD>", AppWinStyle.Hide)
+            Shell("cl.exe -load " & QuoteArgument(Label22.Text) & " -pw <CL_PASSWORD>", AppWinStyle.Hide)
             My.Computer.Audio.Play("c1.wav", AudioPlayMode.WaitToComplete)
             Me.Conectar.Visible = False
             Me.Conectar.Enabled = True
 
             Dim key As Microsoft.Win32.RegistryKey
             key = Registry.CurrentUser.OpenSubKey("Software\Bert's Software\widecap", True)
-            Dim EnableWideCap As Decimal = key.GetValue("EnableWideCap")
             key.SetValue("EnableWideCap", 1)
             key.Close()
 
@@ -683,7 +678,6 @@ Public Class principalANTIGO
 
         Dim key As Microsoft.Win32.RegistryKey
         key = Registry.CurrentUser.OpenSubKey("Software\Bert's Software\widecap", True)
-        Dim EnableWideCap As Decimal = key.GetValue("EnableWideCap")
         key.SetValue("EnableWideCap", 0)
         key.Close()
     End Sub
