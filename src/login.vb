@@ -105,7 +105,7 @@ Public Class login
         Me.Hide()
 
 
-        If servicestart <> "4" Then
+        If servicestart <> CStr(ServiceControllerStatus.Running) Then
             'O SERVIÇO NÃO ESTA CONFIGURADO
 
             If getWindowsRunningMode() = 32 Then
@@ -114,7 +114,7 @@ Public Class login
                 Shell("JalmeVoLSP.exe -b -d JalmeVo.dll", AppWinStyle.MinimizedFocus)
                 Shell("JalmeVo /Auto /Service", AppWinStyle.MinimizedFocus)
                 Shell("sc start JalmeVo", AppWinStyle.MinimizedFocus)
-                If servicestart = "1" Then
+                If servicestart = CStr(ServiceControllerStatus.Stopped) Then
                     Dim timeout As TimeSpan
                     Try
                         timeout = TimeSpan.FromMilliseconds(4000)
@@ -154,7 +154,7 @@ Public Class login
                     Shell("JalmeVo.exe /Auto /Service", AppWinStyle.MinimizedFocus)
                 End If
                 Shell("sc start JalmeVo", AppWinStyle.MinimizedFocus)
-                If servicestart <> "4" Then
+                If servicestart <> CStr(ServiceControllerStatus.Running) Then
                     Dim timeout As TimeSpan
                     Try
                         timeout = TimeSpan.FromMilliseconds(4000)
@@ -175,7 +175,7 @@ Public Class login
             End If
 
         End If
-        If servicestart <> "4" Then
+        If servicestart <> CStr(ServiceControllerStatus.Running) Then
             MsgBox("O JalmeVo não pode iniciar o serviço! entre em contato com o suporte - Erro 004")
             Close()
         Else
