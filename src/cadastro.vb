@@ -12,7 +12,7 @@ Public Class cadastro
     Private HTCLIENT As Integer = &H1
     Private HTCAPTION As Integer = &H2
 
-    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub cadastro_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         If language1 = "ptbr" Then
             Button1.Text = "Cadastrar"
         End If

@@ -9,7 +9,7 @@ Imports System.Text.RegularExpressions
 ''' </summary>
 Public Class localiza
 
-    Private Sub Form3_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub localiza_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Timer1.Enabled = True
     End Sub
 

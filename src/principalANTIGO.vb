@@ -49,7 +49,7 @@ Public Class principalANTIGO
 
     End Sub
 
-    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub principalANTIGO_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         WebBrowser2.Navigate("http://www.servidor.example/launcherurl/launcherconcursotop.html")
         WebBrowser1.Navigate("http://www.servidor.example/launcherurl/launchergoldnovobot.html")
@@ -720,7 +720,7 @@ Public Class principalANTIGO
 
     End Sub
 
-    Private Sub Timer5_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer5widecap.Tick 'verifica o status do DirectCap
+    Private Sub Timer5widecap_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer5widecap.Tick 'verifica o status do DirectCap
 
         Label13.Text = "" 'aqui fica marcado se o direct cap esta aberto ou não
         Dim myProc As System.Diagnostics.Process() = System.Diagnostics.Process.GetProcessesByName("DirectCap")
