@@ -14,7 +14,7 @@ Module Module1
     ''' </summary>
     Declare Function SearchTreeForFile% Lib "IMAGEHLP.DLL" (ByVal lpRootPath$, ByVal lpInputName$, ByVal lpOutputName$)
 
-    Declare Function ExtractIcon Lib "shell32.dll" Alias "ExtractIconExA" (ByVal lpszFile As String, ByVal nIconIndex As Integer, ByRef phiconLarge As IntPtr, ByRef phiconSmall As IntPtr, ByVal nIcons As Integer) As Integer
+    Declare Function ExtractIconEx Lib "shell32.dll" Alias "ExtractIconExA" (ByVal lpszFile As String, ByVal nIconIndex As Integer, ByRef phiconLarge As IntPtr, ByRef phiconSmall As IntPtr, ByVal nIcons As Integer) As Integer
 
     '--DECLARANDO A ROTINA PARA SE PROCURAR O ARQUIVO NO PC DO CLIENTE PARA PODER LER O REGISTRO DO PROGRAMA
     Public Function Procura_Arquivo(ByVal Caminho As String, _
@@ -161,10 +161,10 @@ Erro:
         Dim II_Handle As IntPtr
         Dim II_HandleS As IntPtr
 
-        ExtractIcon(Path, Index, II_Handle, II_HandleS, 1)
+        ExtractIconEx(Path, Index, II_Handle, II_HandleS, 1)
 
         ' If the requested index yields no large icon, index 0 is tried instead.
-        If II_Handle = IntPtr.Zero Then ExtractIcon(Path, 0, II_Handle, II_HandleS, 1)
+        If II_Handle = IntPtr.Zero Then ExtractIconEx(Path, 0, II_Handle, II_HandleS, 1)
 
         If II_Handle <> IntPtr.Zero Then
             If Not small Then
